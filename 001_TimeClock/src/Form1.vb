@@ -5,8 +5,8 @@ Imports System.Text
 
 Public Class Form1
 
-    Private FileStorage As String = "G:\users\timeclock\tcdata\"
-    Private FileLocation As String = "G:\users\timeclock\"
+    Friend FileStorage As String = "G:\users\timeclock\tcdata\"
+    Friend FileLocation As String = "G:\users\timeclock\"
 
     Private Sub CheckMyHoursToolStripMenuItem_Click(sender As Object, e As EventArgs)
         About.ShowDialog()

@@ -3,6 +3,9 @@ Imports System.Drawing.Printing
 
 Public Class ExibeRelatorios
 
+    ' Leitor do texto do relatório, compartilhado pelas chamadas de PrintPage de uma impressão.
+    Private leitor As StringReader
+
     Private Sub ShowReport_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         GetFuncionarios()

@@ -1,0 +1,50 @@
+Namespace My
+
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+
+        Private Shared defaultInstance As MySettings = CType(Synchronized(New MySettings()), MySettings)
+        Private Shared addedHandler As Boolean
+
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                ' Saves the settings when the application shuts down, as SaveMySettingsOnExit asks.
+                If Not addedHandler Then
+                    addedHandler = True
+                    AddHandler My.Application.Shutdown, Sub() If My.Application.SaveMySettingsOnExit Then defaultInstance.Save()
+                End If
+                Return defaultInstance
+            End Get
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("0, 0")> _
+        Public Property MainFormLocation() As Global.System.Drawing.Point
+            Get
+                Return CType(Me("MainFormLocation"), Global.System.Drawing.Point)
+            End Get
+            Set(value As Global.System.Drawing.Point)
+                Me("MainFormLocation") = value
+            End Set
+        End Property
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property localArquivoDados() As String
+            Get
+                Return CType(Me("localArquivoDados"), String)
+            End Get
+            Set(value As String)
+                Me("localArquivoDados") = value
+            End Set
+        End Property
+    End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.RelogioDePonto.My.MySettings
+            Get
+                Return Global.RelogioDePonto.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+
+End Namespace

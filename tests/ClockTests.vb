@@ -36,11 +36,10 @@ Public MustInherit Class ClockTests
     Protected MustOverride Function MainForm() As Form
     Protected MustOverride Function Document(report As Form) As PrintDocument
 
-    Protected Function Start() As Form
+    Protected Sub Start()
         main = MainForm()
         main.Show()
-        Return main
-    End Function
+    End Sub
 
     Protected Function Part(Of T As Control)(form As Form, name As String) As T
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
@@ -215,16 +214,9 @@ Public MustInherit Class ClockTests
         Return more
     End Function
 
-    ' Prints the report of Bob Jones through the print dialog, with OK.
-    Private Function Print(Optional printer As PrintController = Nothing) As List(Of Boolean)
-        Dim more As List(Of Boolean) = Nothing
-        Reports(Sub(report)
-                   more = Pages(report)
-                   If printer IsNot Nothing Then Document(report).PrintController = printer
-                   Part(Of Button)(report, names.Print).PerformClick()
-               End Sub, Sub(dialog) DirectCast(dialog.AcceptButton, Button).PerformClick())
-        Return more
-    End Function
+    Private Shared Sub Accept(dialog As Form)
+        DirectCast(dialog.AcceptButton, Button).PerformClick()
+    End Sub
 
     <Fact>
     Public Sub ChoosingAnEmployeeShowsTheReport()
@@ -253,13 +245,24 @@ Public MustInherit Class ClockTests
     End Sub
 
     <Fact>
-    Public Sub PrintSendsTheReportToThePrinter()
+    Public Sub PrintAfterAPreviewSendsTheReportToThePrinter()
         IO.File.WriteAllText(EmployeeFile("Bob Jones"), names.Header & "Bob Jones" & vbCrLf)
         ' The README's printer, CUPS-PDF, writes each job as a PDF into the user's PDF folder.
         Dim pdfs = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim count = Function() If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Length, 0)
         Dim before = count()
-        Assert.Equal({False}, Print())
+        Dim more As List(Of Boolean) = Nothing
+        Reports(Sub(report)
+                    more = Pages(report)
+                    Part(Of Button)(report, names.Preview).PerformClick()
+                    more.Clear()
+                    Part(Of Button)(report, names.Print).PerformClick()
+                End Sub,
+                Sub(preview)
+                    Ui.Wait(Function() more.Count > 0)
+                    preview.Close()
+                End Sub, AddressOf Accept)
+        Assert.Equal({False}, more)
         Ui.Wait(Function() count() > before)
         Assert.Equal(before + 1, count())
     End Sub
@@ -268,7 +271,12 @@ Public MustInherit Class ClockTests
     Public Sub PrintBreaksPagesWithoutLosingOrRepeatingLines()
         IO.File.WriteAllLines(EmployeeFile("Bob Jones"), Enumerable.Range(1, 150).Select(Function(n) "LINE " & n))
         Dim printer As New PreviewPrintController
-        Dim more = Print(printer)
+        Dim more As List(Of Boolean) = Nothing
+        Reports(Sub(report)
+                    more = Pages(report)
+                    Document(report).PrintController = printer
+                    Part(Of Button)(report, names.Print).PerformClick()
+                End Sub, AddressOf Accept)
         Dim lines = printer.GetPreviewPageInfo().Select(Function(page) TextRows(DirectCast(page.Image, Bitmap))).ToArray()
         Assert.True(lines.Length > 2)
         Assert.Equal(150, lines.Sum())

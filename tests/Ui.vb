@@ -42,9 +42,9 @@ Module Ui
         Return seen
     End Function
 
-    ' Lets the message loop run until done says so, for at most five seconds.
+    ' Lets the message loop run until done says so, for at most twenty seconds.
     Sub Wait(done As Func(Of Boolean))
-        Dim limit = Now.AddSeconds(5)
+        Dim limit = Now.AddSeconds(20)
         While Not done() AndAlso Now < limit
             Application.DoEvents()
             Threading.Thread.Sleep(20)

@@ -70,6 +70,9 @@ Public Class ShowReport
                 .PrintPreviewControl.Zoom = 1
                 .FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
                 .ShowDialog()
+                ' Under Mono the preview leaves its own controller on the document; printing goes
+                ' to the printer again.
+                .Document.PrintController = New StandardPrintController()
             End With
 
         Catch ex As Exception

@@ -156,6 +156,9 @@ Public Class ExibeRelatorios
                 .PrintPreviewControl.Zoom = 1
                 .FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
                 .ShowDialog()
+                ' No Mono, a visualização deixa no documento o seu próprio controlador; a impressão
+                ' volta a ir para a impressora.
+                .Document.PrintController = New StandardPrintController()
             End With
 
 

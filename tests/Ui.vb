@@ -6,17 +6,18 @@ Module Ui
 
     Sub Run(body As Action)
         Dim failure As ExceptionDispatchInfo = Nothing
-        Dim thread As New Threading.Thread(Sub()
-                                     Try
-                                         body()
-                                     Catch ex As Exception
-                                         failure = ExceptionDispatchInfo.Capture(ex)
-                                     Finally
-                                         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-                                             f.Dispose()
-                                         Next
-                                     End Try
-                                 End Sub)
+        Dim thread As New Threading.Thread(
+            Sub()
+                Try
+                    body()
+                Catch ex As Exception
+                    failure = ExceptionDispatchInfo.Capture(ex)
+                Finally
+                    For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+                        f.Dispose()
+                    Next
+                End Try
+            End Sub)
         thread.Start()
         thread.Join()
         If failure IsNot Nothing Then failure.Throw()

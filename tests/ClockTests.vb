@@ -138,7 +138,7 @@ Public MustInherit Class ClockTests
                                  name.Text = "Caro"
                                  shortName = DirectCast(dialog.AcceptButton, Button).Enabled
                                  name.Text = "Carol King"
-                                 DirectCast(dialog.AcceptButton, Button).PerformClick()
+                                 Accept(dialog)
                              End Sub)
                    Assert.False(shortName)
                    Assert.Contains("Carol King", Items(Part(Of ComboBox)(main, names.Combo)))
@@ -182,7 +182,7 @@ Public MustInherit Class ClockTests
         Ui.Run(Sub()
                    Start()
                    Dim about = Ui.Answer(Sub() Menu(names.About).PerformClick(),
-                                         Sub(dialog) DirectCast(dialog.AcceptButton, Button).PerformClick()).Single()
+                                         AddressOf Accept).Single()
                    Assert.Equal(names.AboutTitle, about.Text)
                    Assert.Contains(" 1.0.0.0", String.Join(" ", about.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
                    Assert.False(about.Visible)

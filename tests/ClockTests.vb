@@ -214,7 +214,7 @@ Public MustInherit Class ClockTests
         Return more
     End Function
 
-    Private Shared Sub Accept(dialog As Form)
+    Protected Shared Sub Accept(dialog As Form)
         DirectCast(dialog.AcceptButton, Button).PerformClick()
     End Sub
 

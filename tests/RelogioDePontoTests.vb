@@ -36,17 +36,18 @@ Public Class RelogioDePontoTests
         Return DirectCast(report, ExibeRelatorios).PrintDocument1
     End Function
 
-    ' Types folder into Configurar and clicks Alterar. Returns the folder that Configurar showed.
-    Private Function Configure(folder As String) As String
+    ' Types folder into Configurar and clicks Alterar, then answers with OK the messages that the
+    ' main window shows as it loads that folder. Returns the folder that Configurar showed.
+    Private Function Configure(folder As String, ByRef messages As List(Of Form)) As String
         Dim shown As String = Nothing
-        Ui.Answer(Sub() Menu("mnuConfigurar").PerformClick(),
-                  Sub(dialog)
-                      Dim configurar = DirectCast(dialog, frmConfigurar)
-                      shown = configurar.txtLocalArquivosDados.Text
-                      configurar.txtLocalArquivosDados.Text = folder
-                      configurar.btnAlterar.PerformClick()
-                      configurar.btnSair.PerformClick()
-                  End Sub)
+        messages = Ui.Answer(Sub() Menu("mnuConfigurar").PerformClick(),
+                             Sub(dialog)
+                                 Dim configurar = DirectCast(dialog, frmConfigurar)
+                                 shown = configurar.txtLocalArquivosDados.Text
+                                 configurar.txtLocalArquivosDados.Text = folder
+                                 configurar.btnAlterar.PerformClick()
+                                 configurar.btnSair.PerformClick()
+                             End Sub, AddressOf Ui.Ok).Skip(1).ToList()
         Return shown
     End Function
 
@@ -56,15 +57,32 @@ Public Class RelogioDePontoTests
         Directory.CreateDirectory(other)
         Ui.Run(Sub()
                    Start()
-                   Assert.Equal(Data, Configure(other))
-                   Assert.Empty(Clock("btnRegistroEntrada", "Alice Smith"))
-                   Assert.True(File.Exists(Path.Combine(other, "alice smith.emp")))
-                   Assert.Equal({"Alice Smith", "Bob Jones"}, File.ReadAllLines(Path.Combine(other, "registroEntrada.emp")))
-                   Assert.False(File.Exists(EmployeeFile("Alice Smith")))
+                   Dim messages As List(Of Form) = Nothing
+                   Assert.Equal(Data, Configure(other, messages))
+                   ' A new folder is readied as at a first start: registroEntrada.emp is missing.
+                   Assert.Single(messages)
+                   Assert.Equal({""}, Items(Part(Of ComboBox)(MainForm(), "cbofuncionarios")))
+                   Assert.Empty(Items(Part(Of ListBox)(MainForm(), "lbRegistros")))
+                   Ui.Answer(Sub() Menu("mnuAdicionar").PerformClick(),
+                             Sub(dialog)
+                                 dialog.Controls.OfType(Of TextBox)().Single().Text = "Carla Souza"
+                                 Accept(dialog)
+                             End Sub)
+                   Assert.Empty(Clock("btnRegistroEntrada", "Carla Souza"))
+                   Assert.Single(File.ReadAllLines(Path.Combine(other, "carla souza.emp")), Function(line) IsDate(line))
+                   Assert.Equal({"Carla Souza"}, File.ReadAllLines(Path.Combine(other, "registroEntrada.emp")))
+
+                   ' Back in the first folder, its names and registered list come back.
+                   Assert.Equal(other, Configure(Data, messages))
+                   Assert.Empty(messages)
+                   Assert.Equal({"", "Alice Smith", "Bob Jones"}, Items(Part(Of ComboBox)(MainForm(), "cbofuncionarios")))
+                   Assert.Equal({"Bob Jones"}, Items(Part(Of ListBox)(MainForm(), "lbRegistros")))
 
                    ' With the box empty, Alterar goes back to the default folder.
-                   Assert.Equal(other, Configure(""))
+                   Assert.Equal(Data, Configure("", messages))
                    Assert.Equal(Application.LocalUserAppDataPath & Path.DirectorySeparatorChar, ModuloGlobal.LocalArquivosDados)
+                   ' Loading it made a list there, in the test host's own folder.
+                   File.Delete(ModuloGlobal.LocalArquivosDados & "listaEmpregados.emp")
                End Sub)
     End Sub
 

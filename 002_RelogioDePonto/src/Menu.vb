@@ -90,6 +90,8 @@ Public Class Menu
 
     Private Sub mnuConfigurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuConfigurar.Click
         frmConfigurar.ShowDialog()
+        ' The main window is loaded again, as at start, from the folder now set.
+        Form1_Load(sender, e)
     End Sub
 
     'When user clicks on the Register Entrance button, then add

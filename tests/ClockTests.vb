@@ -109,14 +109,15 @@ Public MustInherit Class ClockTests
 
     <Fact>
     Public Sub ClockOutWritesTheTotalAndUnlistsTheName()
-        IO.File.WriteAllText(EmployeeFile("Bob Jones"), CStr(Now.AddMinutes(-125)) & vbCrLf)
+        ' A day and more in keeps its whole hours.
+        IO.File.WriteAllText(EmployeeFile("Bob Jones"), CStr(Now.AddMinutes(-24 * 60 - 125)) & vbCrLf)
         Ui.Run(Sub()
                    Start()
                    Assert.Empty(Clock(names.ClockOut, "Bob Jones"))
                    Dim lines = IO.File.ReadAllLines(EmployeeFile("Bob Jones"))
                    Assert.Equal(4, lines.Length)
                    Assert.InRange(Now - CDate(lines(1)), TimeSpan.Zero, TimeSpan.FromMinutes(1))
-                   Assert.Matches("^" & names.Total & "2:05:0[01]$", lines(2))
+                   Assert.Matches("^" & names.Total & "26:05:0[01]$", lines(2))
                    Assert.Equal(New String("_"c, 47), lines(3))
                    Assert.Empty(Items(Part(Of ListBox)(main, names.List)))
                    Assert.Empty(Listed(names.ClockedInFile))
@@ -131,6 +132,8 @@ Public MustInherit Class ClockTests
     Public Sub AddAppendsTheNameAndStartsItsFile()
         Ui.Run(Sub()
                    Start()
+                   ' A name chosen before the dialog is gone once the list is read again, and so are the buttons.
+                   Part(Of ComboBox)(main, names.Combo).SelectedItem = "Alice Smith"
                    Dim shortName As Boolean
                    Ui.Answer(Sub() Menu(names.Add).PerformClick(),
                              Sub(dialog)
@@ -142,6 +145,7 @@ Public MustInherit Class ClockTests
                              End Sub)
                    Assert.False(shortName)
                    Assert.Contains("Carol King", Items(Part(Of ComboBox)(main, names.Combo)))
+                   Assert.False(Part(Of Button)(main, names.ClockIn).Enabled)
                    Assert.Equal("Carol King", Listed(names.ListFile).Last())
                    Assert.Equal({names.Header & "Carol King", New String("_"c, 47)}, IO.File.ReadAllLines(EmployeeFile("Carol King")))
 
@@ -232,16 +236,22 @@ Public MustInherit Class ClockTests
     Public Sub PreviewShowsTheReport()
         IO.File.WriteAllText(EmployeeFile("Bob Jones"), names.Header & "Bob Jones" & vbCrLf)
         Dim more As List(Of Boolean) = Nothing
+        Dim printer As New PreviewPrintController
         Dim shown = Reports(Sub(report)
                                 more = Pages(report)
                                 Part(Of Button)(report, names.Preview).PerformClick()
                             End Sub,
                            Sub(preview)
                                Ui.Wait(Function() more.Count > 0)
+                               ' The preview's print button prints its document again, as this does.
+                               Dim document = DirectCast(preview, PrintPreviewDialog).Document
+                               document.PrintController = printer
+                               document.Print()
                                preview.Close()
                            End Sub)
         Assert.IsType(Of PrintPreviewDialog)(shown(1))
-        Assert.Equal({False}, more)
+        Assert.Equal({False, False}, more)
+        Assert.Equal(1, TextRows(DirectCast(printer.GetPreviewPageInfo().Single().Image, Bitmap)))
     End Sub
 
     <Fact>

@@ -59,8 +59,8 @@ Public Class RelogioDePontoTests
                    Start()
                    Dim messages As List(Of Form) = Nothing
                    Assert.Equal(Data, Configure(other, messages))
-                   ' A new folder is readied as at a first start: registroEntrada.emp is missing.
-                   Assert.Single(messages)
+                   ' A new folder is readied as at a first start, with no one registered.
+                   Assert.Empty(messages)
                    Assert.Equal({""}, Items(Part(Of ComboBox)(MainForm(), "cbofuncionarios")))
                    Assert.Empty(Items(Part(Of ListBox)(MainForm(), "lbRegistros")))
                    Ui.Answer(Sub() Menu("mnuAdicionar").PerformClick(),
@@ -87,12 +87,15 @@ Public Class RelogioDePontoTests
     End Sub
 
     <Fact>
-    Public Sub EntradaRefusesANameThatAListedNameContains()
+    Public Sub EntradaAndSaidaMatchTheWholeName()
         File.WriteAllText(Path.Combine(Data, "registroEntrada.emp"), "Alice Smithson" & vbCrLf)
         Ui.Run(Sub()
                    Start()
-                   Assert.Equal("Error", Clock("btnRegistroEntrada", "Alice Smith").Single().Text)
+                   ' Alice Smith is not in, though a listed name holds hers: SAÍDA writes nothing.
+                   Assert.Empty(Clock("btnRegistroSaida", "Alice Smith"))
                    Assert.False(File.Exists(EmployeeFile("Alice Smith")))
+                   Assert.Empty(Clock("btnRegistroEntrada", "Alice Smith"))
+                   Assert.Equal({"Alice Smith", "Alice Smithson"}, File.ReadAllLines(Path.Combine(Data, "registroEntrada.emp")))
                End Sub)
     End Sub
 End Class

@@ -5,14 +5,14 @@ Public Class AddEmployee
     'ADD BUTTON - WRITES THE NEW EMPLOYEE.
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
         Try
-            'Append the employee to employeelist.emp.
-            Dim SW As New StreamWriter(Form1.FileLocation + "employeelist.emp", True)
-            SW.WriteLine(txtEmployeeName.Text)
+            'Create the employee file with its header, first, so a name that can't be a file name is not listed.
+            Dim SW As New StreamWriter(Form1.FileStorage + LCase(txtEmployeeName.Text) + ".emp", True)
+            SW.WriteLine("Employee :  " & txtEmployeeName.Text & vbCrLf & "_______________________________________________")
             SW.Close()
 
-            'Create the employee file with its header.
-            SW = New StreamWriter(Form1.FileStorage + LCase(txtEmployeeName.Text) + ".emp", True)
-            SW.WriteLine("Employee :  " & txtEmployeeName.Text & vbCrLf & "_______________________________________________")
+            'Append the employee to employeelist.emp.
+            SW = New StreamWriter(Form1.FileLocation + "employeelist.emp", True)
+            SW.WriteLine(txtEmployeeName.Text)
             SW.Close()
 
             txtEmployeeName.Clear()

@@ -234,7 +234,7 @@ Partial Class Form1
         Me.MainMenuStrip = Me.menuItems
         Me.MaximizeBox = False
         Me.Name = "Form1"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "TimeClock"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.menuItems.ResumeLayout(False)

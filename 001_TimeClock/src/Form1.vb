@@ -70,7 +70,8 @@ Public Class Form1
         getemployees()
 
         'Select the first entry in the emloyee combobox.
-        cboEmployees.SelectedIndex = 0
+        ' An empty list has none, and the buttons stay off.
+        If cboEmployees.Items.Count > 0 Then cboEmployees.SelectedIndex = 0
 
         'Fill the list with employees that have clocked in.
         getclockedin()
@@ -191,7 +192,8 @@ Public Class Form1
 
             'Convert total time calculation for readability.
             DateResult = DateResult.Add(TotalTime)
-            total = DateResult.ToString("H:mm:ss")
+            ' The hours are counted whole, so a day and more in is not cut down to the time of day.
+            total = Int(TotalTime.TotalHours) & DateResult.ToString(":mm:ss")
             'Write employee clocking out info back to employee file.
             'Get path of employee file.
             Dim EOut As String = FileStorage + LCase(cboEmployees.SelectedItem) + ".emp"
@@ -237,10 +239,12 @@ Public Class Form1
     Public Sub getclockedin()
         Try
             Dim ClockedInList As String = FileLocation + "clockedin.emp"
-            ' If reading fails, the list stays empty after the message is shown.
+            ' If reading fails, the list stays empty; an error other than a missing file is shown.
             listIn.Items.Clear()
 
             listIn.Items.AddRange(File.ReadAllLines(ClockedInList))
+        Catch ex As FileNotFoundException
+            ' No one has clocked in yet: the file is written at the first clock-in.
         Catch ex As Exception
             'MSG is for debugging
             MessageBox.Show(ex.Message)
@@ -259,6 +263,9 @@ Public Class Form1
 
             ' If reading fails, the combo box stays empty after the message is shown.
             cboEmployees.Items.Clear()
+            ' No name is selected now, so the buttons are off until one is chosen.
+            btnIn.Enabled = False
+            btnOut.Enabled = False
 
             cboEmployees.Items.AddRange(File.ReadAllLines(EList))
 

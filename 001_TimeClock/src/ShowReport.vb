@@ -59,6 +59,11 @@ Public Class ShowReport
         brush.Dispose()
     End Sub
 
+    ' Every preview or print, the preview's own print button too, starts at the report's top.
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.BeginPrint
+        reader = New StringReader(rtbReport.Text)
+    End Sub
+
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
         Try
             reader = New StringReader(rtbReport.Text)

@@ -8,22 +8,23 @@ Public Class AdicionarEmpregado
         Dim swArquivoRelatorio As StreamWriter  ' Objeto p/gerenciar arquivo
 
         Try
+            'Cria o arquivo do empregado 
+            sArquivoRelatorio = ModuloGlobal.LocalArquivosDados & LCase(txtNomeFuncionario.Text) & ".emp"
+            ' The name, lowercased, becomes the file name, and append mode means adding an
+            ' existing name again writes a second header into the same file. It comes first, so a
+            ' name that can't be a file name is not listed.
+            swArquivoRelatorio = New StreamWriter(sArquivoRelatorio, True)
+            swArquivoRelatorio.WriteLine("Funcionário :  " & _
+                                         txtNomeFuncionario.Text & _
+                                         vbCrLf & "_______________________________________________")
+            swArquivoRelatorio.Close()
+
+
             ' Acrescenta o funcionário ao arquivo geral listaEmpregados.emp
             sArquivoRelatorio = ModuloGlobal.LocalArquivosDados & "listaEmpregados.emp"
             ' Append mode creates the list file if missing and adds one name per line.
             swArquivoRelatorio = New StreamWriter(sArquivoRelatorio, True)
             swArquivoRelatorio.WriteLine(txtNomeFuncionario.Text)
-            swArquivoRelatorio.Close()
-
-
-            'Cria o arquivo do empregado 
-            sArquivoRelatorio = ModuloGlobal.LocalArquivosDados & LCase(txtNomeFuncionario.Text) & ".emp"
-            ' The name, lowercased, becomes the file name, and append mode means adding an
-            ' existing name again writes a second header into the same file.
-            swArquivoRelatorio = New StreamWriter(sArquivoRelatorio, True)
-            swArquivoRelatorio.WriteLine("Funcionário :  " & _
-                                         txtNomeFuncionario.Text & _
-                                         vbCrLf & "_______________________________________________")
             swArquivoRelatorio.Close()
 
             txtNomeFuncionario.Clear()

@@ -63,7 +63,7 @@ Public Class ExibeRelatorios
         ByVal texto As PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         ' The reader leitor is shared between calls, so each page carries on from where the
-        ' previous page stopped. It must be recreated before every preview or print.
+        ' previous page stopped. PrintDocument1_BeginPrint recreates it before every preview or print.
         Dim intNumeroLinhasImpressas As Integer ' Número de linhas impressas
         Dim fontePadrao As Font ' A fonte de impressão.
         Dim NumeroLinhasPorPagina As Single = 0 ' O número máximo de linhas que cabem em uma página.
@@ -127,6 +127,11 @@ Public Class ExibeRelatorios
         pincel.Dispose()
     End Sub
 
+    ' Every preview or print, the preview's own print button too, starts at the report's top.
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.BeginPrint
+        leitor = New StringReader(rtbRelatorio.Text)
+    End Sub
+
     Private Sub btnVisualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVisualizar.Click
 
         visualiza()
@@ -140,8 +145,8 @@ Public Class ExibeRelatorios
             ' Faz com que a StringReader leia a saída do conteúdo da caixa
             ' de conteúdo RichTextBox.
             AConteudo = rtbRelatorio.Text
-            ' The preview consumes this reader while it renders the pages, so printing builds its
-            ' own.
+            ' The preview consumes this reader while it renders the pages; BeginPrint makes a new
+            ' one for each print, also from the preview's own print button.
             leitor = New StringReader(AConteudo)
 
             ' Abre o diálogo de visualização de impressão.

@@ -266,7 +266,7 @@ Partial Class Menu
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.MaximizeBox = False
         Me.Name = "Menu"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Relogio De Ponto"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.menuItems.ResumeLayout(False)

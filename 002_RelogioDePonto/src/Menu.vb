@@ -59,7 +59,8 @@ Public Class Menu
         GetFuncionarios()
 
         'Selecionar o primeiro item do arquivo
-        cbofuncionarios.SelectedIndex = 0
+        ' An empty list has none, and the buttons stay off.
+        If cbofuncionarios.Items.Count > 0 Then cbofuncionarios.SelectedIndex = 0
 
         'Agora que os funcionários são carregados , chame A sub para obter os tempos de entrada , se houver.
         GetRegistroEntrada()
@@ -102,9 +103,8 @@ Public Class Menu
         Dim registrado As Boolean = False
         Dim index As Integer = 0
         For index = 0 To lbRegistros.Items.Count - 1
-            ' Matching is by substring, so a row counts as this person if it contains the selected
-            ' name anywhere.
-            If lbRegistros.Items(index).ToString().Contains(cbofuncionarios.SelectedItem) Then
+            ' Only a row holding the whole selected name counts as this person.
+            If lbRegistros.Items(index).ToString() = CStr(cbofuncionarios.SelectedItem) Then
                 registrado = True
                 MsgBox("Error -  Este funcionario já foi registrado .", MsgBoxStyle.OkOnly, "Error")
                 Exit For
@@ -163,7 +163,7 @@ Public Class Menu
         Dim registrado As Boolean = False
         Dim index As Integer = 0
         For index = 0 To lbRegistros.Items.Count - 1
-            If lbRegistros.Items(index).ToString().Contains(cbofuncionarios.SelectedItem) Then
+            If lbRegistros.Items(index).ToString() = CStr(cbofuncionarios.SelectedItem) Then
                 registrado = True
                 Exit For
             End If
@@ -184,15 +184,15 @@ Public Class Menu
             ' time that the entrance button wrote. Any other last line makes this conversion
             ' throw, and it sits outside the Try.
             Dim toTime As TimeSpan = (Now - varDate)
-            ' New Date is midnight of day one, and H:mm:ss keeps only the time of day. So 9h05m30s
-            ' shows as "9:05:30", while 26h shows as "2:00:00" because whole days are dropped.
+            ' New Date is midnight of day one, and mm:ss keeps the minutes and seconds. The hours
+            ' are counted whole, so 9h05m30s shows as "9:05:30" and 26h as "26:00:00".
             Dim TimeDefault As Date = New Date
 
             'Criar a nova hora $ adicionar o local destino para o permitir
             Dim newTime As Date = TimeDefault.Add(toTime)
 
             'Save the new text as a variable
-            Dim objText = newTime.ToString("H:mm:ss")
+            Dim objText = Int(toTime.TotalHours) & newTime.ToString(":mm:ss")
 
 
             Dim sFileNameSaida As String = ModuloGlobal.LocalArquivosDados + LCase(cbofuncionarios.SelectedItem) + ".emp"
@@ -246,10 +246,12 @@ Public Class Menu
     Sub GetRegistroEntrada()
         Try
             Dim PathFile As String = ModuloGlobal.LocalArquivosDados & "registroEntrada.emp"
-            ' The list is cleared before the read, so if the file can't be read it stays empty and
-            ' the error is shown.
+            ' The list is cleared before the read, so if the file can't be read it stays empty; an
+            ' error other than a missing file is shown.
             lbRegistros.Items.Clear()
             lbRegistros.Items.AddRange(IO.File.ReadAllLines(PathFile))
+        Catch ex As IO.FileNotFoundException
+            ' No one is registered yet: the file is written at the first ENTRADA.
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -260,6 +262,9 @@ Public Class Menu
         Try
             Dim PathFile As String = ModuloGlobal.LocalArquivosDados & "listaEmpregados.emp"
             cbofuncionarios.Items.Clear()
+            ' No name is selected now, so the buttons are off until one is chosen.
+            btnRegistroEntrada.Enabled = False
+            btnRegistroSaida.Enabled = False
             ' Every line becomes an item, including the empty first line.
             cbofuncionarios.Items.AddRange(IO.File.ReadAllLines(PathFile))
         Catch ex As Exception

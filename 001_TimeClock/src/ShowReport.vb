@@ -66,8 +66,6 @@ Public Class ShowReport
 
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
         Try
-            reader = New StringReader(rtbReport.Text)
-
             Dim PreviewBox As New PrintPreviewDialog
             With PreviewBox
                 .Document = PrintDocument1
@@ -87,8 +85,6 @@ Public Class ShowReport
 
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         PrintDialog1.Document = PrintDocument1
-        reader = New StringReader(rtbReport.Text)
-
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.Print()
         End If

@@ -38,7 +38,7 @@ Public Class AdicionarEmpregado
         End Try
     End Sub
 
-    Private Sub btnCancelar_Button_Click(sender As System.Object, e As System.EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(sender As System.Object, e As System.EventArgs) Handles btnCancelar.Click
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
     End Sub

@@ -6,7 +6,7 @@ Public Class ExibeRelatorios
     ' Leitor do texto do relatório, compartilhado pelas chamadas de PrintPage de uma impressão.
     Private leitor As StringReader
 
-    Private Sub ShowReport_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub ExibeRelatorios_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         GetFuncionarios()
 
@@ -60,7 +60,7 @@ Public Class ExibeRelatorios
 
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, _
-        ByVal texto As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         ' The reader leitor is shared between calls, so each page carries on from where the
         ' previous page stopped. PrintDocument1_BeginPrint recreates it before every preview or print.
@@ -68,7 +68,7 @@ Public Class ExibeRelatorios
         Dim fontePadrao As Font ' A fonte de impressão.
         Dim NumeroLinhasPorPagina As Single = 0 ' O número máximo de linhas que cabem em uma página.
         Dim xLeft As Single ' A margem à esquerda de onde escrever
-        Dim yEsquerda As Single ' A margem superior de onde escrever
+        Dim ySuperior As Single ' A margem superior de onde escrever
         Dim LinhaAtual As String ' O texto da Linha atual do RichTextBox (ou String vazia).
         Dim yCoordenada As Single = 0 ' O y coordenada de onde desenhar a linha atual.
 
@@ -77,8 +77,8 @@ Public Class ExibeRelatorios
         intNumeroLinhasImpressas = 0
 
         ' Usa as margens da página para posicionar o texto.
-        xLeft = texto.MarginBounds.Left
-        yEsquerda = texto.MarginBounds.Top
+        xLeft = e.MarginBounds.Left
+        ySuperior = e.MarginBounds.Top
         ' Seta o texto da Linha para atual como sem valor para o inicio da página.
         LinhaAtual = Nothing
 
@@ -91,16 +91,16 @@ Public Class ExibeRelatorios
 
         ' This value is not rounded. For example, 900 / 20.5 = 43.9 still lets the loop draw 44
         ' lines.
-        NumeroLinhasPorPagina = texto.MarginBounds.Height / fontePadrao.GetHeight(texto.Graphics)
+        NumeroLinhasPorPagina = e.MarginBounds.Height / fontePadrao.GetHeight(e.Graphics)
 
         ' Imprime a página com as linhas calculadas para esta página.
         LinhaAtual = leitor.ReadLine()
 
         While intNumeroLinhasImpressas < NumeroLinhasPorPagina
-            yCoordenada = yEsquerda + _
-                          (intNumeroLinhasImpressas * fontePadrao.GetHeight(texto.Graphics))
+            yCoordenada = ySuperior + _
+                          (intNumeroLinhasImpressas * fontePadrao.GetHeight(e.Graphics))
 
-            texto.Graphics.DrawString(LinhaAtual, fontePadrao, pincel, xLeft, _
+            e.Graphics.DrawString(LinhaAtual, fontePadrao, pincel, xLeft, _
                                    yCoordenada, New StringFormat())
             ' Incrementa o número de linhas de texto impressos.
             intNumeroLinhasImpressas += 1
@@ -119,9 +119,9 @@ Public Class ExibeRelatorios
         ' Quando não houver mais texto, não há mais páginas
         ' e, portanto, fica definido HasMorePages como false.
         If leitor.Peek() <> -1 Then
-            texto.HasMorePages = True
+            e.HasMorePages = True
         Else
-            texto.HasMorePages = False
+            e.HasMorePages = False
         End If
         ' Only the brush is disposed here, because the font belongs to the RichTextBox.
         pincel.Dispose()

@@ -11,7 +11,7 @@ Public Class Menu
     End Sub
 
     'Efeito de fade/desvanecer no fechar da aplicação
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Menu_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The fade runs 100 steps of 15 ms, about 1.5 seconds, with opacity going from 1.00 down
         ' to 0.01 while the UI thread is blocked.
         Dim counter As Integer = 100
@@ -24,7 +24,7 @@ Public Class Menu
 
 
     'Classe Para inserir uma mensagem de confirmação no fechamento da aplicação
-    Private Sub Form1_FormClosing(ByVal sender As Object, _
+    Private Sub Menu_FormClosing(ByVal sender As Object, _
               ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Answering No cancels the close. Application.Exit also raises FormClosing, so Sair asks
@@ -37,7 +37,7 @@ Public Class Menu
 
 
     'Toda vez que o formulário estiver pronto para interagir com o usuário
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Menu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         timerDataHora.Start()
         Dim sFileName As String = ModuloGlobal.LocalArquivosDados & "listaEmpregados.emp"
@@ -92,7 +92,7 @@ Public Class Menu
     Private Sub mnuConfigurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuConfigurar.Click
         frmConfigurar.ShowDialog()
         ' The main window is loaded again, as at start, from the folder now set.
-        Form1_Load(sender, e)
+        Menu_Load(sender, e)
     End Sub
 
     'When user clicks on the Register Entrance button, then add

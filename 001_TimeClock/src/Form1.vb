@@ -53,8 +53,7 @@ Public Class Form1
             ' File.Create returns an open stream. It is disposed before StreamWriter opens the
             ' same path.
             File.Create(EmployeeList).Dispose()
-            Dim employeelist2 As String = FileLocation + "employeelist.emp"
-            Dim SW As New StreamWriter(employeelist2, True)
+            Dim SW As New StreamWriter(EmployeeList, True)
             ' The empty line gives the combo box at least one item, so setting SelectedIndex to 0
             ' in Form1_Load has an entry to select.
             SW.WriteLine("")
@@ -196,8 +195,7 @@ Public Class Form1
             total = Int(TotalTime.TotalHours) & DateResult.ToString(":mm:ss")
             'Write employee clocking out info back to employee file.
             'Get path of employee file.
-            Dim EOut As String = FileStorage + LCase(cboEmployees.SelectedItem) + ".emp"
-            Dim TimeClockOut As New StreamWriter(EOut, True)
+            Dim TimeClockOut As New StreamWriter(EmployeeClockOut, True)
             ' After clock-out the file ends with the separator line. The next clock-in must append
             ' a new timestamp before the next clock-out reads it.
             TimeClockOut.WriteLine(Now() & vbCrLf & "Total Time:   " & total & vbCrLf & "_______________________________________________")

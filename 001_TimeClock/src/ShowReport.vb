@@ -79,7 +79,7 @@ Public Class ShowReport
             End With
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, "Print Preview Error")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Print Preview Error")
         End Try
     End Sub
 

@@ -140,14 +140,11 @@ Public Class ExibeRelatorios
     Private Sub visualiza()
 
         Try
-            Dim AConteudo As String
-
             ' Faz com que a StringReader leia a saída do conteúdo da caixa
             ' de conteúdo RichTextBox.
-            AConteudo = rtbRelatorio.Text
             ' The preview consumes this reader while it renders the pages; BeginPrint makes a new
             ' one for each print, also from the preview's own print button.
-            leitor = New StringReader(AConteudo)
+            leitor = New StringReader(rtbRelatorio.Text)
 
             ' Abre o diálogo de visualização de impressão.
             ' O PrintDocument1 é passado para 
@@ -168,7 +165,7 @@ Public Class ExibeRelatorios
 
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, "Erro na visualização da impressão")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro na visualização da impressão")
 
         End Try
     End Sub
@@ -179,14 +176,12 @@ Public Class ExibeRelatorios
         ' Liga o PrintDialog1 ao documento de impressão PrintDocument1
         '
         PrintDialog1.Document = PrintDocument1
-        Dim AConteudo As String
         '
         'A Classe StringReader é utilizada para ler a impressão da saida de o conteúdo
         'da caixa de conteúdo RichTextBox.
         '
-        AConteudo = rtbRelatorio.Text
         ' The reader is created before the dialog opens, so cancelling only leaves it unused.
-        leitor = New StringReader(AConteudo)
+        leitor = New StringReader(rtbRelatorio.Text)
 
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             ' Inicia a impressão como sendo o PrintDocument1, que envia o

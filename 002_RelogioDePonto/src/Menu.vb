@@ -47,7 +47,7 @@ Public Class Menu
             ' The stream from File.Create is closed first so the StreamWriter below can open the
             ' same file.
             System.IO.File.Create(sFileName).Dispose()
-            Dim objWriter As New System.IO.StreamWriter(ModuloGlobal.LocalArquivosDados & "listaEmpregados.emp", True)
+            Dim objWriter As New System.IO.StreamWriter(sFileName, True)
             objWriter.WriteLine("")
             objWriter.Close()
 
@@ -143,7 +143,7 @@ Public Class Menu
 
                 ' The whole clocked-in list is rewritten on each change. GetRegistroEntrada reads
                 ' it back at start-up, one name per line.
-                System.IO.File.WriteAllText((ModuloGlobal.LocalArquivosDados & "registroEntrada.emp"), sb.ToString())
+                System.IO.File.WriteAllText(ModuloGlobal.LocalArquivosDados & "registroEntrada.emp", sb.ToString())
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -194,10 +194,7 @@ Public Class Menu
             'Save the new text as a variable
             Dim objText = Int(toTime.TotalHours) & newTime.ToString(":mm:ss")
 
-
-            Dim sFileNameSaida As String = ModuloGlobal.LocalArquivosDados + LCase(cbofuncionarios.SelectedItem) + ".emp"
-
-            Dim objWriterSaida As New System.IO.StreamWriter(sFileNameSaida, True)
+            Dim objWriterSaida As New System.IO.StreamWriter(sFileName, True)
             ' A departure writes three lines: the time, the total and a separator line.
             objWriterSaida.WriteLine(Now & vbCrLf & "Tempo Total:   " & objText & vbCrLf & "_______________________________________________")
             objWriterSaida.Close()
@@ -216,7 +213,7 @@ Public Class Menu
                     sb.AppendLine(CType(item, String))
                 Next
 
-                System.IO.File.WriteAllText((ModuloGlobal.LocalArquivosDados & "registroEntrada.emp"), sb.ToString())
+                System.IO.File.WriteAllText(ModuloGlobal.LocalArquivosDados & "registroEntrada.emp", sb.ToString())
 
 
             Catch ex As Exception

@@ -188,7 +188,7 @@ Public Class Menu
             ' are counted whole, so 9h05m30s shows as "9:05:30" and 26h as "26:00:00".
             Dim TimeDefault As Date = New Date
 
-            'Criar a nova hora $ adicionar o local destino para o permitir
+            'Criar a nova hora: o tempo trabalhado somado à data padrão
             Dim newTime As Date = TimeDefault.Add(toTime)
 
             'Save the new text as a variable
@@ -238,7 +238,7 @@ Public Class Menu
 
     End Sub
 
-    'Este sub é necessário porque estamos tentando repor uma LISTA COM un ¨^$ARQV$ ... para cada registro
+    'Este sub é necessário porque estamos tentando repor uma LISTA COM um ARQV ... para cada registro
     'Ate a quantidade de registros no ARQV 
     Sub GetRegistroEntrada()
         Try

@@ -140,12 +140,6 @@ Public Class ExibeRelatorios
     Private Sub visualiza()
 
         Try
-            ' Faz com que a StringReader leia a saída do conteúdo da caixa
-            ' de conteúdo RichTextBox.
-            ' The preview consumes this reader while it renders the pages; BeginPrint makes a new
-            ' one for each print, also from the preview's own print button.
-            leitor = New StringReader(rtbRelatorio.Text)
-
             ' Abre o diálogo de visualização de impressão.
             ' O PrintDocument1 é passado para 
             ' o diálogo de pré-visualização de impressão.
@@ -176,12 +170,6 @@ Public Class ExibeRelatorios
         ' Liga o PrintDialog1 ao documento de impressão PrintDocument1
         '
         PrintDialog1.Document = PrintDocument1
-        '
-        'A Classe StringReader é utilizada para ler a impressão da saida de o conteúdo
-        'da caixa de conteúdo RichTextBox.
-        '
-        ' The reader is created before the dialog opens, so cancelling only leaves it unused.
-        leitor = New StringReader(rtbRelatorio.Text)
 
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             ' Inicia a impressão como sendo o PrintDocument1, que envia o
